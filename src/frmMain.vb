@@ -44,6 +44,7 @@ Public Class frmMain
                 txtSquare(i, j).Font = New Font(FontFamily.GenericSansSerif, 8, FontStyle.Regular)
                 txtSquare(i, j).Cursor = Cursors.Default
                 txtSquare(i, j).ContextMenuStrip = mnuInput
+                txtSquare(i, j).ContextMenu = Nothing   'Mono gives a TextBox a ContextMenu of its own, which would win over mnuInput.
 
                 If (i + j) Mod 2 = 0 Then   'Color the box such that no two adjacent boxes have the same color.
                     txtSquare(i, j).BackColor = Color.LightBlue
