@@ -18,4 +18,16 @@ Public Class WindowTests
             Assert.StartsWith("About ", d.Captions(0))
         End Using
     End Sub
+
+    <Fact>
+    Sub HelpOnThisProgramHandsTheHelpFileShippedBesideTheProgramToTheViewer()
+        Environment.SetEnvironmentVariable("MONO_HELP_VIEWER", "true")   '' Mono's viewer setting: a program that ends at once
+        Using frm As frmMain = StartForm(), d As New Dialogs()
+            frm.HelpOnThisProgramToolStripMenuItem.PerformClick()
+            Assert.Empty(d.Captions)
+        End Using
+        Dim chm As String = IO.File.ReadAllText(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Sudoku Help.chm"), Text.Encoding.ASCII)
+        Assert.StartsWith("ITSF", chm)
+        Assert.Contains("/index.html", chm)
+    End Sub
 End Class
