@@ -2,7 +2,7 @@ Public Class FileAndToolbarTests
     Const OnlyNine As String = "     " & vbCrLf & "     " & vbCrLf & "    9"
 
     <Fact>
-    Sub OpenLoadsA81DigitFile()
+    Sub OpenLoadsAn81DigitFile()
         Using frm As frmMain = StartForm()
             Assert.Empty(OpenGrid(frm, "123456780" & New String("0"c, 72)))
             Assert.Equal("1", Square(frm, 1, 1).Text)
