@@ -53,6 +53,7 @@ End Class
 ''Works frmMain as a user does.
 Friend Module Drive
     Public Const AllOpen As String = "1 2 3" & vbCrLf & "4 5 6" & vbCrLf & "7 8 9"
+    Public Const OnlyNine As String = "     " & vbCrLf & "     " & vbCrLf & "    9"
     Public Const Solved As String = "123456789456789123789123456234567891567891234891234567345678912678912345912345678"
 
     Function StartForm() As frmMain

@@ -1,6 +1,4 @@
 Public Class FileAndToolbarTests
-    Const OnlyNine As String = "     " & vbCrLf & "     " & vbCrLf & "    9"
-
     <Fact>
     Sub OpenLoadsAn81DigitFile()
         Using frm As frmMain = StartForm()

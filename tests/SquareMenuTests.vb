@@ -17,7 +17,7 @@ Public Class SquareMenuTests
             For k As Integer = 1 To 8
                 Choose(frm, 2, 2, "Eliminate " & k)
             Next
-            Assert.Equal("     " & vbCrLf & "     " & vbCrLf & "    9", Square(frm, 2, 2).Text)
+            Assert.Equal(OnlyNine, Square(frm, 2, 2).Text)
             Assert.Equal({"Make 9"}, RightClick(frm, 2, 2))
             Assert.Equal(AllOpen, Square(frm, 2, 3).Text)
         End Using
