@@ -275,6 +275,9 @@ Public Class frmMain
                 End If
             Next
         Next
+
+        controlFont1.Dispose()      '' release the page's fonts
+        controlFont2.Dispose()
     End Sub
 
     '' capture the 'show/hide candidate' button
