@@ -336,8 +336,8 @@ Public Class frmMain
     ''Textboxes are in array txtSquare(rows, cols) to enable easy identification of a particular square
     ''from the grid model.
     Sub updateDisplay()
-        Dim controlFont1 As New Font(FontFamily.GenericSansSerif, 8, FontStyle.Regular)     ''Some fonts to display the textboxes.
-        Dim controlFont2 As New Font(FontFamily.GenericSansSerif, 20, FontStyle.Bold)
+        Static controlFont1 As New Font(FontFamily.GenericSansSerif, 8, FontStyle.Regular)     ''Some fonts to display the textboxes, made once and kept for every refresh.
+        Static controlFont2 As New Font(FontFamily.GenericSansSerif, 20, FontStyle.Bold)
 
         For r = 1 To 9      ''Cycle through the grid rows.
             For c = 1 To 9  ''And its columns.
