@@ -146,7 +146,7 @@ Public Class frmMain
 
             updateDisplay()                         '' update the form in response to changes just made
 
-            If grid.InconsistentL() Then     '' check for inconsistency (we want the user to know they've made a mistake)
+            If grid.HasEmptySquareWithNoCandidates() Then     '' check for inconsistency (we want the user to know they've made a mistake)
                 MessageBox.Show("The puzzle cannot be solved from this position.  At least one number (maybe more) is in the wrong place.", "Sudoku: Inconsistent Puzzle", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
             End If
 
