@@ -139,7 +139,7 @@ Public Class SudokuGrid
         Return True
     End Function
 
-    Public Function HasEmptySquareWithNoCandidates() As Object
+    Public Function HasEmptySquareWithNoCandidates() As Boolean
         For i As Integer = 1 To 9
             For j As Integer = 1 To 9
                 ' Unlike IsConsistent, this does not look for duplicate values.
