@@ -1,6 +1,6 @@
 ''This class holds one square of the model SudokuGrid: its value and its candidate flags.
 Public Class GridSquare
-    Public ValueG As Integer = 0            '' Value of the square, 0 for empty.
+    Public Number As Integer = 0            '' Value of the square, 0 for empty.
     ''' <summary>
     ''' Index 0 to 8 of the square's 3x3 mini square in row-major order, as GridRefs in SudokuGrid expects.
     ''' </summary>

@@ -29,7 +29,7 @@ Public Class SudokuGrid
 
     Public Sub EnterItem(ByVal row As Integer, ByVal col As Integer, ByVal cellValue As Integer)
 
-        GridCell(row, col).ValueG = cellValue
+        GridCell(row, col).Number = cellValue
         For i As Integer = 1 To 9
             ' Value(k) = 1 marks k as ruled out. The entered cell itself is marked too, because it
             ' lies in its own row.
@@ -50,20 +50,20 @@ Public Class SudokuGrid
         For i As Integer = 1 To 9
             For j As Integer = 1 To 9
                 'for each cell in grid, check if candidates are available in row, column and mini square
-                If GridCell(i, j).ValueG = 0 Then
+                If GridCell(i, j).Number = 0 Then
                     ' Only empty cells are rebuilt. A filled cell keeps the flags it had.
                     For k As Integer = 1 To 9
                         GridCell(i, j).Value(k) = 0
                         For l As Integer = 1 To 9
                             'row check
                             If l <> j Then
-                                If GridCell(i, l).ValueG = k Then
+                                If GridCell(i, l).Number = k Then
                                     GridCell(i, j).Value(k) = 1
                                 End If
                             End If
                             'column check
                             If l <> i Then
-                                If GridCell(l, j).ValueG = k Then
+                                If GridCell(l, j).Number = k Then
                                     GridCell(i, j).Value(k) = 1
                                 End If
                             End If
@@ -71,7 +71,7 @@ Public Class SudokuGrid
                         'check mini square
                         For p As Integer = GridRefs(GridCell(i, j).MiniSquare, 0) To GridRefs(GridCell(i, j).MiniSquare, 0) + 2
                             For q As Integer = GridRefs(GridCell(i, j).MiniSquare, 1) To (GridRefs(GridCell(i, j).MiniSquare, 1) + 2)
-                                If GridCell(p, q).ValueG = k Then GridCell(i, j).Value(k) = 1
+                                If GridCell(p, q).Number = k Then GridCell(i, j).Value(k) = 1
                             Next
                         Next
                     Next
@@ -99,7 +99,7 @@ Public Class SudokuGrid
             For j As Integer = 1 To 9
                 ' This relies on candidate flags being current, kept so by EnterItem or
                 ' RecalculateCandidates.
-                If (GridCell(i, j).ValueG = 0) AndAlso (GridCell(i, j).NumCandidates = 0) Then Return False
+                If (GridCell(i, j).Number = 0) AndAlso (GridCell(i, j).NumCandidates = 0) Then Return False
             Next
         Next
 
@@ -111,7 +111,7 @@ Public Class SudokuGrid
             For i As Integer = 1 To 9
                 c = 0
                 For j As Integer = 1 To 9
-                    If GridCell(i, j).ValueG = k Then c += 1
+                    If GridCell(i, j).Number = k Then c += 1
                 Next
                 If c > 1 Then Return False
             Next
@@ -119,7 +119,7 @@ Public Class SudokuGrid
             For j As Integer = 1 To 9
                 c = 0
                 For i As Integer = 1 To 9
-                    If GridCell(i, j).ValueG = k Then c += 1
+                    If GridCell(i, j).Number = k Then c += 1
                 Next
                 If c > 1 Then Return False
             Next
@@ -128,7 +128,7 @@ Public Class SudokuGrid
                 c = 0
                 For i As Integer = CInt(GridRefs(l, 0)) To CInt(GridRefs(l, 0) + 2)
                     For j As Integer = CInt(GridRefs(l, 1)) To CInt((GridRefs(l, 1) + 2))
-                        If GridCell(i, j).ValueG = k Then c += 1
+                        If GridCell(i, j).Number = k Then c += 1
                     Next
                 Next
                 If c > 1 Then Return False
@@ -143,7 +143,7 @@ Public Class SudokuGrid
         For i As Integer = 1 To 9
             For j As Integer = 1 To 9
                 ' Unlike IsConsistent, this does not look for duplicate values.
-                If (GridCell(i, j).ValueG = 0) AndAlso (GridCell(i, j).NumCandidates = 0) Then Return True
+                If (GridCell(i, j).Number = 0) AndAlso (GridCell(i, j).NumCandidates = 0) Then Return True
             Next
         Next
         Return False
@@ -177,7 +177,7 @@ Public Class SudokuGrid
                 ' Str puts a space before non-negative numbers, and Trim removes it. A value of 0
                 ' to 9 then gives one character, so the result is the 81-character form that
                 ' ReadValues reads.
-                filestr &= Trim(Str(GridCell(i, j).ValueG))
+                filestr &= Trim(Str(GridCell(i, j).Number))
             Next
         Next
         CreateFileString = filestr
@@ -192,7 +192,7 @@ Public Class SudokuGrid
             For col As Integer = 1 To 9
                 ' When nothing is left, all nine digits are present in nine cells, so none
                 ' repeats. An empty cell's "0" removes nothing.
-                tmpStr = tmpStr.Replace(GridCell(row, col).ValueG.ToString, String.Empty)
+                tmpStr = tmpStr.Replace(GridCell(row, col).Number.ToString, String.Empty)
             Next
             If tmpStr.Length > 0 Then Return False
         Next
@@ -201,7 +201,7 @@ Public Class SudokuGrid
         For col As Integer = 1 To 9
             tmpStr = "123456789"
             For row As Integer = 1 To 9
-                tmpStr = tmpStr.Replace(GridCell(row, col).ValueG.ToString, String.Empty)
+                tmpStr = tmpStr.Replace(GridCell(row, col).Number.ToString, String.Empty)
             Next
             If tmpStr.Length > 0 Then Return False
         Next
@@ -211,7 +211,7 @@ Public Class SudokuGrid
             tmpStr = "123456789"
             For i As Integer = CInt(GridRefs(l, 0)) To CInt(GridRefs(l, 0) + 2)
                 For j As Integer = CInt(GridRefs(l, 1)) To CInt((GridRefs(l, 1) + 2))
-                    tmpStr = tmpStr.Replace(GridCell(i, j).ValueG.ToString, String.Empty)
+                    tmpStr = tmpStr.Replace(GridCell(i, j).Number.ToString, String.Empty)
                 Next
             Next
             If tmpStr.Length > 0 Then Return False

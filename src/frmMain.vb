@@ -95,7 +95,7 @@ Public Class frmMain
     Private Sub mnuInput_Opening(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles mnuInput.Opening
         Me.mnuInput.Items.Clear()           '' Clear the menu so we now have an empty slate to work with.
 
-        If grid(tempR, tempC).ValueG = 0 Then   '' location currently empty
+        If grid(tempR, tempC).Number = 0 Then   '' location currently empty
             For i = 1 To 9                      '' first consider all possibities (empty square)
                 ' A flag of 0 means the candidate is still open, which matches the 1 written when
                 ' eliminating.
@@ -119,7 +119,7 @@ Public Class frmMain
 
         ' An empty square with no candidates left would give an empty menu, so the menu is not
         ' shown at all.
-        If grid(tempR, tempC).ValueG = 0 AndAlso grid(tempR, tempC).NumCandidates() = 0 Then    '' if no eliminations left
+        If grid(tempR, tempC).Number = 0 AndAlso grid(tempR, tempC).NumCandidates() = 0 Then    '' if no eliminations left
             e.Cancel = True                                                             '' then don't show the menu
         End If
     End Sub
@@ -130,7 +130,7 @@ Public Class frmMain
         If Not e.ClickedItem.Text.StartsWith("E") Then  '' if menu item didn't start with an "E", user wants to fill a square
             ' Both Make and Remove Number reach this point, and the square's current value decides
             ' which one was offered.
-            If grid(tempR, tempC).ValueG = 0 Then   '' if square empty
+            If grid(tempR, tempC).Number = 0 Then   '' if square empty
                 ' "Make " is five characters long, so the digit is at index 5. For example, "Make
                 ' 7" gives 7.
                 Dim z As Integer = Int(e.ClickedItem.Text.Substring(5, 1))  '' get value of the candidate
@@ -138,7 +138,7 @@ Public Class frmMain
                 '' click once to close it and then again to make a menu
                 grid.EnterItem(tempR, tempC, z)     '' enter the value
             Else                                    '' removing number
-                grid(tempR, tempC).ValueG = 0           '' change value to 0 (no selection)
+                grid(tempR, tempC).Number = 0           '' change value to 0 (no selection)
                 ' Recalculating also drops every manual elimination, as the Recalculate Candidates
                 ' prompt warns.
                 grid.RecalculateCandidates()        '' recalculate the eliminated candidates (can't trust the user to do so!)
@@ -264,8 +264,8 @@ Public Class frmMain
 
                 g.DrawRectangle(Pens.LightGray, r)          '' draw a light gray outline on the rectangle for definition
 
-                If grid(i, j).ValueG <> 0 Then                                  '' has a number been placed?
-                    g.DrawString(grid(i, j).ValueG, controlFont2, Brushes.Black, r2)    '' yes, write this to the page
+                If grid(i, j).Number <> 0 Then                                  '' has a number been placed?
+                    g.DrawString(grid(i, j).Number, controlFont2, Brushes.Black, r2)    '' yes, write this to the page
                 Else
                     ' The printout shows candidates according to the same setting as the screen,
                     ' but it never shows the filter highlight.
@@ -349,7 +349,7 @@ Public Class frmMain
                     txtSquare(r, c).BackColor = Color.White
                 End If
 
-                If grid(r, c).ValueG = 0 Then           ''Location empty?
+                If grid(r, c).Number = 0 Then           ''Location empty?
                     If displayCandidates = True Then    ''displayCandidates says whether we want to show candidates or not.
                         txtSquare(r, c).Font = controlFont1
                         txtSquare(r, c).Text = grid(r, c).DisplayCandidates     ''Empty - display what candidates remain.
@@ -366,7 +366,7 @@ Public Class frmMain
                     End If
                 Else                                ''Location has a value filled in.
                     txtSquare(r, c).Font = controlFont2     ''Display larger font to denote a solution.
-                    txtSquare(r, c).Text = Trim(Str(grid(r, c).ValueG))
+                    txtSquare(r, c).Text = Trim(Str(grid(r, c).Number))
                 End If
             Next
         Next

@@ -3,7 +3,7 @@ Public Class SudokuGridTests
     Sub EnterItemRulesTheValueOutOfRowColumnAndBoxOnly()
         Dim g As New SudokuGrid()
         g.EnterItem(5, 5, 7)
-        Assert.Equal(7, g(5, 5).ValueG)
+        Assert.Equal(7, g(5, 5).Number)
         Assert.Equal(1, g(5, 1)(7))
         Assert.Equal(1, g(1, 5)(7))
         Assert.Equal(1, g(6, 4)(7))
@@ -16,7 +16,7 @@ Public Class SudokuGridTests
         Dim g As New SudokuGrid()
         g.EnterItem(1, 1, 5)
         g.EnterItem(9, 9, 4)
-        g(1, 1).ValueG = 0
+        g(1, 1).Number = 0
         g(2, 2)(3) = 1
         g.RecalculateCandidates()
         Assert.Equal(0, g(1, 9)(5))
